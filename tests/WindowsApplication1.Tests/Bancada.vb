@@ -13,12 +13,14 @@ Public MustInherit Class Bancada
         Tela.Show()
     End Sub
 
-    ' Puts finger n on the reader: an image of its own, written over the one there.
+    ' Puts finger n on the reader: an image of its own, moved in whole in place of the one there.
     Protected Sub PorDedo(ByVal n As Integer)
         Using imagem As New Bitmap(8, 8)
             imagem.SetPixel(n Mod 8, n \ 8 Mod 8, Color.FromArgb(255, n Mod 256, 0, 0))
-            imagem.Save(_dedo, Imaging.ImageFormat.Png)
+            imagem.Save(_dedo & ".novo", Imaging.ImageFormat.Png)
         End Using
+        TirarDedo()
+        File.Move(_dedo & ".novo", _dedo)
     End Sub
 
     Protected Sub TirarDedo()
