@@ -21,7 +21,7 @@ Public Class Form1
         InitializeComponent()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCapture.Click
+    Private Sub btnCapture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCapture.Click
         Dim bCap As Boolean
 
         With ImgDigital1
@@ -40,7 +40,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerify.Click
+    Private Sub btnVerify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerify.Click
 
         ' Atualiza a imagem
         With ImgDigital2
