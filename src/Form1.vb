@@ -133,7 +133,7 @@ Public Class Form1
     End Sub
 
     Private Sub btnProcurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcurar.Click
-        Dim iID As String = ""
+        Dim sID As String = ""
         Dim bCap As Boolean
         Dim template As String = ""
 
@@ -147,11 +147,11 @@ Public Class Form1
         If bCap Then
 
             ' Procura
-            iID = _gKernel.Bio_ProcuraTemplate(iID, template)
+            sID = _gKernel.Bio_ProcuraTemplate(sID, template)
 
         End If
 
-        eMatricula.Text = iID
+        eMatricula.Text = sID
 
         ' An empty ID covers both a failed capture and a search with no match.
         If eMatricula.Text.Equals("") Then
